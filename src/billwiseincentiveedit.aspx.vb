@@ -148,7 +148,7 @@ Partial Class DoctorIncentive_BillwiseIncentiveEdit
                              "And To_Date('" & toDt.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) & " 23:59:59', 'dd/MM/yyyy hh24:mi:ss')  "
                 If txtBillno.Value.Trim.Length > 0 And txtBillno.Value <> "0" Then
                     txtBillno.Value = txtBillno.Value.PadLeft(6, "0"c)
-                    strCriteria = strCriteria & "And Rfundreceiptmast.Rf_No = '" & txtBillno.Value.Replace("'", "") & "' "
+                    strCriteria = strCriteria & "And Refundreceiptmast.Rf_No = '" & txtBillno.Value.Replace("'", "") & "' "
                 End If
                 If txtPatientName.Value.Trim.Length > 0 And txtPatientName.Value <> "" Then
                     strCriteria = strCriteria & "And Upper(Ptc_Ptname) Like '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "''") & "%' "
