@@ -8,6 +8,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class doctorincentive_billwiseincentiveedit_aspx
         Inherits Global.DoctorIncentive_BillwiseIncentiveEdit
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
