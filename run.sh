@@ -9,10 +9,10 @@ root=$(cd "$(dirname "$0")" && pwd)
 run=$root/.run
 pgdata=/tmp/billwise-incentive-pg
 pg() { runuser -u postgres -- "$(ls -d /usr/lib/postgresql/*/bin | tail -n 1)/$@"; }
-export MONO_IOMAP=all
 
 start() {
     mkdir -p "$run"
+    [ -d "$root/src/node_modules" ] || npm ci --prefix "$root/src" --silent
     dotnet build "$root/src/App.vbproj" -nologo -v quiet
     if [ ! -d "$pgdata" ]; then
         install -d -o postgres "$pgdata"
@@ -26,11 +26,12 @@ start() {
     setsid fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9091 >"$run/fastcgi.log" 2>&1 &
     echo $! >"$run/fastcgi.pid"
     nginx -p "$root/" -c nginx.conf
+    for i in $(seq 60); do curl -sf -o /dev/null http://127.0.0.1:8080/Login.aspx && break; sleep 1; done
     echo "Open http://127.0.0.1:8080/Login.aspx?user=admin"
 }
 
 stop() {
-    [ -f "$run/nginx.pid" ] && nginx -p "$root/" -c nginx.conf -s stop || true
+    [ -f "$run/nginx.pid" ] && nginx -p "$root/" -c nginx.conf -s stop 2>/dev/null || true
     [ -f "$run/fastcgi.pid" ] && kill -- -"$(cat "$run/fastcgi.pid")" 2>/dev/null || true
     rm -f "$run/fastcgi.pid"
     pg pg_ctl -D "$pgdata" -m fast stop >/dev/null 2>&1 || true
