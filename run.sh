@@ -40,6 +40,6 @@ stop() {
 case "${1:-}" in
     start) start ;;
     stop) stop ;;
-    test) start; trap stop EXIT; dotnet test "$root/tests/Tests.vbproj" ;;
+    test) trap stop EXIT; start; dotnet test "$root/tests/Tests.vbproj" ;;
     *) echo "usage: $0 start|stop|test" >&2; exit 2 ;;
 esac
