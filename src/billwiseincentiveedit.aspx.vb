@@ -47,7 +47,7 @@ Partial Class DoctorIncentive_BillwiseIncentiveEdit
         Try
             Dim ItemDictionary As New Dictionary(Of String, String)
             Dim strCriteria As String = ""
-            Dim objCGHS As New DoctorIncentiveBLL
+            Dim objDoctorIncentiveBLL As New DoctorIncentiveBLL
             Dim dtData As New DataTable
             Dim frmDt, toDt As DateTime
             If txtFrom.Text = "" Then
@@ -178,7 +178,7 @@ Partial Class DoctorIncentive_BillwiseIncentiveEdit
                 End If
             End If
 
-            dtData = objCGHS.GetBillsForIncentiveEdit(ItemDictionary, ddlBill.SelectedValue)
+            dtData = objDoctorIncentiveBLL.GetBillsForIncentiveEdit(ItemDictionary, ddlBill.SelectedValue)
 
             If dtData.Rows.Count > 0 Then
                 If Val(hidHeight.Value) > 1 Then
