@@ -25,13 +25,12 @@ Partial Class DoctorIncentive_BillwiseIncentiveEdit
             _genFun.CheckSession()
             If Not IsPostBack Then
 
-                Dim hsDto As New HospitalDto
                 Dim hosDto As New HospitalDto
                 Dim objHospitalBLL As New Cylaza.Sysatro.CAS.Domain.HospitalBLL
                 Dim objCriteria As New Cylaza.Sysatro.CAS.Core.Criteria
                 hosDto = objHospitalBLL.Retrieve(objCriteria)(0)
 
-                hidDecimal.Value = IIf(Convert.ToInt32(hosDto.HospitalDecimal) = 0, 2, Convert.ToInt32(hosDto.HospitalDecimal))
+                hidDecimal.Value = IIf(hosDto.HospitalDecimal = 0, 2, hosDto.HospitalDecimal)
 
                 txtFrom.Text = _genFun.GetDateString(DateTime.Now, "dd/MM/yyyy")
                 txtTo.Text = _genFun.GetDateString(DateTime.Now, "dd/MM/yyyy")
