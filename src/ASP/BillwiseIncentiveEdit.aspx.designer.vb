@@ -92,9 +92,8 @@ Namespace ASP
             Dim __ctrl As New HtmlHead("head")
             Me.Head1 = __ctrl
             __ctrl.ID = "Head1"
-            Dim meta As HtmlMeta = Me.__BuildControl__control2()
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(meta)
+            __parser.AddParsedSubObject(Me.__BuildControl__control2())
             __parser.AddParsedSubObject(Me.__BuildControl__control3())
             __parser.AddParsedSubObject(Me.__BuildControl__control4())
             __parser.AddParsedSubObject(Me.__BuildControl__control5())
@@ -429,9 +428,8 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control20(ByVal __ctrl As Control)
-            Dim literal As DataBoundLiteralControl = Me.__BuildControl__control21()
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(literal)
+            __parser.AddParsedSubObject(Me.__BuildControl__control21())
             __parser.AddParsedSubObject(Me.__BuildControl__control22())
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                                    "))
             __parser.AddParsedSubObject(Me.__BuildControl__control23())
@@ -521,9 +519,8 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control34(ByVal __ctrl As Control)
-            Dim literal As DataBoundLiteralControl = Me.__BuildControl__control35()
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(literal)
+            __parser.AddParsedSubObject(Me.__BuildControl__control35())
         End Sub
 
         <DebuggerNonUserCode()>
@@ -679,9 +676,8 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control53(ByVal __ctrl As Control)
-            Dim literal As DataBoundLiteralControl = Me.__BuildControl__control54()
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(literal)
+            __parser.AddParsedSubObject(Me.__BuildControl__control54())
         End Sub
 
         <DebuggerNonUserCode()>
